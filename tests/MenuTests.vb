@@ -1,0 +1,17 @@
+Imports Xunit
+
+Public Class MenuTests
+    Inherits FormTest
+
+    <Fact>
+    Public Sub StartShowsMenuAndBalance()
+        Assert.Equal("Marlin Casino", Ctl("TItle").Text)
+        Assert.Equal("Please Select a Game to play", Ctl("Label2").Text)
+        Assert.Equal("Black Jack", Ctl("BJlbl").Text)
+        Assert.Equal("Slots", Ctl("SlotsLbl").Text)
+        Assert.Equal("High Low", Ctl("HighLow").Text)
+        Assert.Equal("Baccarat", Ctl("baccaratbtn").Text)
+        AssertShown("TItle", "Label2", "BJlbl", "SlotsLbl", "HighLow", "baccaratbtn", "Moneylbl")
+        AssertBalance(1000)
+    End Sub
+End Class
