@@ -401,7 +401,7 @@ Public Class Form1
     ''' </summary>
     Private Sub Hitbtn_Click(sender As Object, e As EventArgs) Handles Hitbtn.Click
 
-        If c3 <= 0 Then
+        If c3 < 0 Then
 
             c3 = user.Next(0, 52)
 
@@ -437,7 +437,7 @@ Public Class Form1
 
             Scorelbl.Text = score.ToString()
 
-        ElseIf c4 <= 0 Then
+        ElseIf c4 < 0 Then
 
             c4 = user.Next(0, 52)
 
@@ -540,7 +540,7 @@ Public Class Form1
 
             End If
 
-            If d3 <= 0 Then
+            If d3 < 0 Then
 
                 d3 = user.Next(0, 52)
 
@@ -577,7 +577,7 @@ Public Class Form1
                 End If
 
                 DealerLbl.Text = dscore.ToString()
-            ElseIf d4 <= 0 Then
+            ElseIf d4 < 0 Then
 
                 d4 = user.Next(0, 52)
 
@@ -1747,8 +1747,8 @@ Public Class Form1
                     Exit Sub
                 End If
             End If
-            ' The dealer stands on 5 when the player's total is 0 to 3 or 9.
-            If dscore = 5 And (score = 0 Or score = 1 Or score = 2 Or score = 3 Or score = 9 Or score = 9) Then
+            ' The dealer stands on 5 when the player's total is 0 to 3, 8 or 9.
+            If dscore = 5 And (score = 0 Or score = 1 Or score = 2 Or score = 3 Or score = 8 Or score = 9) Then
                 If score > dscore Then
                     money = money + bet + bet
                     Moneylbl.Text = money.ToString("C2")
@@ -2213,7 +2213,7 @@ Public Class Form1
                     Exit Sub
                 End If
             End If
-            If dscore = 5 And (score = 0 Or score = 1 Or score = 2 Or score = 3 Or score = 9 Or score = 9) Then
+            If dscore = 5 And (score = 0 Or score = 1 Or score = 2 Or score = 3 Or score = 8 Or score = 9) Then
                 If score < dscore Then
                     money = money + bet + bet * 0.95
                     Moneylbl.Text = money.ToString("C2")
