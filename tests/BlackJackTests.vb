@@ -37,7 +37,7 @@ Public Class BlackJackTests
         AssertHidden("Hitbtn", "Standbtn")
 
         Press("Quitbtn")
-        AssertShown("TItle", "BJlbl", "SlotsLbl", "HighLow", "baccaratbtn")
+        AssertMenu()
         AssertHidden("BJpb", "Dealbtn", "card1", "Dealer1")
     End Sub
 
@@ -121,7 +121,8 @@ Public Class BlackJackTests
         Deal("1000", 36, 20, 37, 29, 48)
         Press("Hitbtn")
         AssertBalance(0)
-        AssertShown("TItle", "BJlbl", "SlotsLbl", "HighLow", "baccaratbtn", "ResultLbl")
+        AssertMenu()
+        AssertShown("ResultLbl")
         AssertHidden("BJpb", "Dealbtn")
         Assert.Equal("You ran out out of funds, add more to play again", Ctl("ResultLbl").Text)
         For Each game In {"BJlbl", "SlotsLbl", "HighLow", "baccaratbtn"}

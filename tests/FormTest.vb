@@ -77,6 +77,10 @@ Public MustInherit Class FormTest
         Next
     End Sub
 
+    Protected Sub AssertMenu()
+        AssertShown("TItle", "Label2", "BJlbl", "SlotsLbl", "HighLow", "baccaratbtn")
+    End Sub
+
     Protected Sub AssertHidden(ParamArray names As String())
         For Each name In names
             Assert.False(Ctl(name).Visible, name & " should be hidden")

@@ -29,7 +29,7 @@ Public Class HighLowTests
         AssertBalance(1100)
 
         Press("Quit3")
-        AssertShown("TItle", "BJlbl", "SlotsLbl", "HighLow", "baccaratbtn")
+        AssertMenu()
         AssertHidden("BJpb", "Deal3", "SlotPB1", "SlotPB2")
     End Sub
 

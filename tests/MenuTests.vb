@@ -11,7 +11,8 @@ Public Class MenuTests
         Assert.Equal("Slots", Ctl("SlotsLbl").Text)
         Assert.Equal("High Low", Ctl("HighLow").Text)
         Assert.Equal("Baccarat", Ctl("baccaratbtn").Text)
-        AssertShown("TItle", "Label2", "BJlbl", "SlotsLbl", "HighLow", "baccaratbtn", "Moneylbl")
+        AssertMenu()
+        AssertShown("Moneylbl")
         AssertBalance(1000)
     End Sub
 End Class

@@ -17,7 +17,7 @@ Public Class SlotsTests
         AssertBalance(1025)
 
         Press("Quit2Btn")
-        AssertShown("TItle", "BJlbl", "SlotsLbl", "HighLow", "baccaratbtn")
+        AssertMenu()
         AssertHidden("SlotPB", "RollBtn", "SlotPB1")
     End Sub
 
@@ -45,7 +45,8 @@ Public Class SlotsTests
         Open("SlotsLbl")
         Press("RollBtn")
         AssertBalance(10)
-        AssertShown("TItle", "SlotsLbl", "ResultLbl")
+        AssertMenu()
+        AssertShown("ResultLbl")
         AssertHidden("SlotPB", "RollBtn")
         Assert.Equal("You don't have enough money to play this game. please add more funds and try again!", Ctl("ResultLbl").Text)
         Assert.False(Ctl("SlotsLbl").Enabled)
