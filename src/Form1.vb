@@ -718,8 +718,8 @@ Public Class Form1
 
         ElseIf score = dscore Then
 
-            ' Equal totals return the stake. When the dealer's total is higher, none of these
-            ' branches match and the stake stays taken.
+            ' Equal totals return the stake. When the dealer's total is higher, the stake stays
+            ' taken and only the out-of-funds check in the last branch runs.
             money = money + bet
             Moneylbl.Text = money.ToString("C2")
             bet = 0
@@ -757,6 +757,18 @@ Public Class Form1
                 ResultLbl.Visible = True
                 Exit Sub
             End If
+
+        ElseIf money = 0 Then
+            Me.Refresh()
+            System.Threading.Thread.Sleep(1000)
+            Quitbtn.PerformClick()
+            BJlbl.Enabled = False
+            SlotsLbl.Enabled = False
+            HighLow.Enabled = False
+            baccaratbtn.Enabled = False
+            ResultLbl.Text = "You ran out out of funds, add more to play again"
+            ResultLbl.Visible = True
+            Exit Sub
 
         End If
 

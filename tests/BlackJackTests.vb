@@ -120,6 +120,18 @@ Public Class BlackJackTests
         ' Player 10C 6C busts on KC against the dealer's 10D 8D.
         Deal("1000", 36, 20, 37, 29, 48)
         Press("Hitbtn")
+        AssertOutOfFunds()
+    End Sub
+
+    <Fact>
+    Public Sub LosingTheWholeBalanceToAHigherDealerDisablesEveryGame()
+        ' Player 10C 6C stands; the dealer's 10D 8D stands on 18.
+        Deal("1000", 36, 20, 37, 29)
+        Press("Standbtn")
+        AssertOutOfFunds()
+    End Sub
+
+    Private Sub AssertOutOfFunds()
         AssertBalance(0)
         AssertMenu()
         AssertShown("ResultLbl")
