@@ -72,12 +72,17 @@ Public Class BlackJackTests
 
     <Fact>
     Public Sub DealerDrawsTo17ThenStandsAndHigherDealerKeepsStake()
-        ' Player 10C 6C; the dealer's 10D 2C draws 5C to 17 and stops.
-        Deal("100", 36, 20, 37, 4, 16)
+        ' Player 10C 6C; the dealer's 10D 2C draws 5C to 17 and stops. Four cards are left over.
+        Deal("100", 36, 20, 37, 4, 16, 40, 41, 44, 45)
         Press("Standbtn")
         Assert.Equal("17", Ctl("DealerLbl").Text)
         AssertShown("Dealer3")
         AssertHidden("Dealer4")
+        AssertBalance(900)
+
+        ' The lost stake is not dealt again from the empty bet box.
+        Press("Dealbtn")
+        AssertHidden("card1", "Hitbtn")
         AssertBalance(900)
     End Sub
 
