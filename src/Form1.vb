@@ -22,8 +22,8 @@ Public Class Form1
     Dim d4 As Integer = -1
     Dim d5 As Integer = -1
     ''' <summary>
-    ''' This is the current stake in whole units, read from Bettxt. A value of 0 means no bet has
-    ''' been accepted.
+    ''' This is the current stake in whole units, read from Bettxt. A value of 0 or less means no
+    ''' bet has been accepted.
     ''' </summary>
     Dim bet As Integer = 0
     ''' <summary>
@@ -169,12 +169,12 @@ Public Class Form1
 
         ' When the text is not numeric, bet keeps the value it already held. When the text is
         ' numeric but not a whole Integer, such as "12.5", TryParse sets bet to 0 and nothing is
-        ' dealt.
+        ' dealt. A negative whole number deals nothing either.
         If IsNumeric(Bettxt.Text) = True Then
             Integer.TryParse(Bettxt.Text, bet)
         End If
 
-        If bet <> 0 Then
+        If bet > 0 Then
 
             ' The stake is taken before the cards are dealt. Settlement adds back bet for a push
             ' or bet + bet for a win, and a loss adds nothing.
@@ -1093,7 +1093,7 @@ Public Class Form1
             Integer.TryParse(Bettxt.Text, bet)
         End If
 
-        If bet <> 0 Then
+        If bet > 0 Then
             Bettxt.Visible = False
             money = money - bet
             ' If the balance cannot cover the bet, it is restored and the bet box shows again with
@@ -1405,7 +1405,7 @@ Public Class Form1
         If IsNumeric(Bettxt.Text) = True Then
             Integer.TryParse(Bettxt.Text, bet)
         End If
-        If bet <> 0 Then
+        If bet > 0 Then
 
             Scorelbl.Visible = True
             DealerLbl.Visible = True
@@ -1917,7 +1917,7 @@ Public Class Form1
         If IsNumeric(Bettxt.Text) = True Then
             Integer.TryParse(Bettxt.Text, bet)
         End If
-        If bet <> 0 Then
+        If bet > 0 Then
 
             Scorelbl.Visible = True
             DealerLbl.Visible = True

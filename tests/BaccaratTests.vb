@@ -24,6 +24,15 @@ Public Class BaccaratTests
     End Sub
 
     <Fact>
+    Public Sub NegativeBetDealsOnNeitherSide()
+        Bet("-100")
+        Press("deal4")
+        Press("deal5")
+        AssertHidden("card1", "Dealer1")
+        AssertBalance(1000)
+    End Sub
+
+    <Fact>
     Public Sub DealerBetPaysNinetyFivePercent()
         ' Player 10C 2C draws JC to 2; the dealer's 10D 3H draws 4D to 7.
         Cards(36, 4, 37, 10, 40, 13)

@@ -52,11 +52,13 @@ Public Class BlackJackTests
     End Sub
 
     <Fact>
-    Public Sub TextThatIsNotANumberDealsNothing()
-        Bet("ten")
-        Press("Dealbtn")
-        AssertHidden("card1", "Dealer1", "Hitbtn")
-        AssertBalance(1000)
+    Public Sub BetThatIsNotAPositiveWholeNumberDealsNothing()
+        For Each stake In {"ten", "-100"}
+            Bet(stake)
+            Press("Dealbtn")
+            AssertHidden("card1", "Dealer1", "Hitbtn")
+            AssertBalance(1000)
+        Next
     End Sub
 
     <Fact>

@@ -45,11 +45,15 @@ Public Class HighLowTests
     End Sub
 
     <Fact>
-    Public Sub BetOverBalanceIsRefused()
+    Public Sub BetOverBalanceOrNegativeIsRefused()
         Bet("5000")
         Press("Deal3")
         AssertHidden("HighBtn", "LowBtn", "SlotPB2")
         AssertShown("Bettxt")
+        AssertBalance(1000)
+        Bet("-100")
+        Press("Deal3")
+        AssertHidden("HighBtn", "LowBtn")
         AssertBalance(1000)
     End Sub
 End Class
