@@ -199,9 +199,10 @@ Public Class Form1
 
             Moneylbl.Text = money.ToString("C2")
 
-            ' The bet box stays locked until Stand settles the hand, so the stake cannot change in
-            ' the middle of a hand.
+            ' The bet box and Deal stay locked until Stand settles the hand, so the stake cannot
+            ' change or be taken again in the middle of a hand.
             Bettxt.Enabled = False
+            Dealbtn.Enabled = False
             score = 0
             dscore = 0
 
@@ -773,10 +774,12 @@ Public Class Form1
         End If
 
         ' Reset for the next hand. The stake is cleared, so a lost hand's bet is not dealt again from
-        ' an empty box. The bet box opens again, and Hit and Stand stay hidden until the next Deal.
+        ' an empty box. The bet box and Deal open again, and Hit and Stand stay hidden until the next
+        ' Deal.
         bet = 0
         Bettxt.Text = ""
         Bettxt.Enabled = True
+        Dealbtn.Enabled = True
         Hitbtn.Enabled = False
         Standbtn.Enabled = False
         Hitbtn.Visible = False

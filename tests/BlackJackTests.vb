@@ -25,6 +25,7 @@ Public Class BlackJackTests
         Assert.Equal("15", Ctl("Scorelbl").Text)
         Assert.Equal("16", Ctl("DealerLbl").Text)
         AssertBalance(900)
+        Assert.False(Ctl("Dealbtn").Enabled, "Deal should wait for Stand")
 
         Press("Hitbtn")
         AssertShown("card3")
@@ -35,6 +36,7 @@ Public Class BlackJackTests
         Assert.Equal("18", Ctl("DealerLbl").Text)
         AssertBalance(1100)
         AssertHidden("Hitbtn", "Standbtn")
+        Assert.True(Ctl("Dealbtn").Enabled)
 
         Press("Quitbtn")
         AssertMenu()
