@@ -1140,19 +1140,21 @@ Public Class Form1
                 dscore = dscore + 10
             End If
 
-            ' The guess buttons appear only once a bet has been accepted.
+            ' The guess buttons appear only once a bet has been accepted, and Deal waits for the
+            ' guess.
             HighBtn.Enabled = True
             HighBtn.Visible = True
             LowBtn.Enabled = True
             LowBtn.Visible = True
+            Deal3.Enabled = False
 
         End If
 
     End Sub
 
     ''' <summary>
-    ''' The player guessed that the second card would be higher. The bet box opens again at once for
-    ''' the next round.
+    ''' The player guessed that the second card would be higher. The bet box and Deal open again at
+    ''' once for the next round.
     ''' </summary>
     Private Sub HighBtn_Click(sender As Object, e As EventArgs) Handles HighBtn.Click
 
@@ -1162,6 +1164,7 @@ Public Class Form1
         LowBtn.Visible = False
         Bettxt.Visible = True
         Bettxt.Enabled = True
+        Deal3.Enabled = True
         Bettxt.Text = ""
         hlu = user.Next(0, 52)
 
@@ -1242,6 +1245,7 @@ Public Class Form1
         LowBtn.Visible = False
         Bettxt.Visible = True
         Bettxt.Enabled = True
+        Deal3.Enabled = True
         Bettxt.Text = ""
         hlu = user.Next(0, 52)
         While hlu = hld

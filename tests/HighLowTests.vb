@@ -21,12 +21,14 @@ Public Class HighLowTests
         AssertShown("SlotPB2", "HighBtn", "LowBtn")
         Assert.NotNull(DirectCast(Ctl("SlotPB2"), PictureBox).Image)
         AssertBalance(900)
+        Assert.False(Ctl("Deal3").Enabled, "Deal should wait for the guess")
 
         Press("HighBtn")
         Assert.NotNull(DirectCast(Ctl("SlotPB1"), PictureBox).Image)
         AssertHidden("HighBtn", "LowBtn")
         AssertShown("Bettxt")
         AssertBalance(1100)
+        Assert.True(Ctl("Deal3").Enabled)
 
         Press("Quit3")
         AssertMenu()
@@ -40,6 +42,7 @@ Public Class HighLowTests
         AssertBalance(1100)
         ' 10C, then KC: both are worth 10.
         Deal("100", 36, 48)
+        AssertBalance(1000)
         Press("HighBtn")
         AssertBalance(1100)
     End Sub
