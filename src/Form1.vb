@@ -528,8 +528,8 @@ Public Class Form1
     Private Sub Standbtn_Click(sender As Object, e As EventArgs) Handles Standbtn.Click
 
         ' The dealer draws while below 17 and stands on 17 or more, whatever the player's total
-        ' is.
-        While dscore < 17
+        ' is. Five cards is the limit, as for the player, so every card counted stays shown.
+        While dscore < 17 And d5 < 0
 
             If dscore > 21 Then
                 money = money + bet + bet
