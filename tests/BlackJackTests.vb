@@ -76,7 +76,8 @@ Public Class BlackJackTests
 
     <Fact>
     Public Sub DealerDrawsTo17ThenStandsAndHigherDealerKeepsStake()
-        ' Player 10C 6C; the dealer's 10D 2C draws 5C to 17 and stops. Four cards are left over.
+        ' Player 10C 6C; the dealer's 10D 2C draws 5C to 17 and stops. The last four cards are for
+        ' a re-deal that must not come.
         Deal("100", 36, 20, 37, 4, 16, 40, 41, 44, 45)
         Press("Standbtn")
         Assert.Equal("17", Ctl("DealerLbl").Text)
