@@ -773,9 +773,9 @@ Public Class Form1
 
         End If
 
-        ' Reset for the next hand. The stake is cleared, so a lost hand's bet is not dealt again from
-        ' an empty box. The bet box and Deal open again, and Hit and Stand stay hidden until the next
-        ' Deal.
+        ' Reset for the next hand. The stake is cleared, so a lost hand's bet is not dealt again
+        ' from an empty box. The bet box and Deal open again, and Hit and Stand stay hidden until
+        ' the next Deal.
         bet = 0
         Bettxt.Text = ""
         Bettxt.Enabled = True
