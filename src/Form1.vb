@@ -1,9 +1,9 @@
 Public Class Form1
 
     ''' <summary>
-    ''' user draws the cards for every card game; slot only drives the reels.
+    ''' cards draws every card of the card games; slot only drives the reels.
     ''' </summary>
-    Dim user As New Random
+    Dim cards As New Random
     Dim slot As New Random
     ''' <summary>
     ''' These totals are shared by blackjack, high-low and both baccarat bets. Every deal resets
@@ -216,18 +216,18 @@ Public Class Form1
             d5 = -1
 
             ' Random.Next(0, 52) returns 0 to 51, one value for each CardList image.
-            c1 = user.Next(0, 52)
-            c2 = user.Next(0, 52)
-            d1 = user.Next(0, 52)
-            d2 = user.Next(0, 52)
+            c1 = cards.Next(0, 52)
+            c2 = cards.Next(0, 52)
+            d1 = cards.Next(0, 52)
+            d2 = cards.Next(0, 52)
 
             ' All four cards are redrawn until they are distinct, so no card appears twice in the
             ' opening deal.
             While c1 = c2 Or c1 = d1 Or c1 = d2 Or c2 = d1 Or c2 = d2 Or d1 = d2
-                c1 = user.Next(0, 52)
-                c2 = user.Next(0, 52)
-                d1 = user.Next(0, 52)
-                d2 = user.Next(0, 52)
+                c1 = cards.Next(0, 52)
+                c2 = cards.Next(0, 52)
+                d1 = cards.Next(0, 52)
+                d2 = cards.Next(0, 52)
             End While
 
             ' The card value comes from the CardList order, which holds four suits per rank.
@@ -404,11 +404,11 @@ Public Class Form1
 
         If c3 < 0 Then
 
-            c3 = user.Next(0, 52)
+            c3 = cards.Next(0, 52)
 
             While c3 = c1 Or c3 = c2 Or c3 = d1 Or c3 = d2
 
-                c3 = user.Next(0, 52)
+                c3 = cards.Next(0, 52)
 
             End While
             card3.Visible = True
@@ -440,11 +440,11 @@ Public Class Form1
 
         ElseIf c4 < 0 Then
 
-            c4 = user.Next(0, 52)
+            c4 = cards.Next(0, 52)
 
             While c4 = c1 Or c4 = c2 Or c4 = d1 Or c4 = d2 Or c4 = c3
 
-                c4 = user.Next(0, 52)
+                c4 = cards.Next(0, 52)
 
             End While
             card4.Visible = True
@@ -475,9 +475,9 @@ Public Class Form1
 
         Else
 
-            c5 = user.Next(0, 52)
+            c5 = cards.Next(0, 52)
             While c5 = c1 Or c5 = c2 Or c5 = d1 Or c5 = d2 Or c5 = c3 Or c5 = c4
-                c5 = user.Next(0, 52)
+                c5 = cards.Next(0, 52)
             End While
             card5.Visible = True
             card5.Image = CardList.Images(c5)
@@ -543,13 +543,13 @@ Public Class Form1
 
             If d3 < 0 Then
 
-                d3 = user.Next(0, 52)
+                d3 = cards.Next(0, 52)
 
                 ' The new card is checked against all ten slots. Empty slots hold -1 and never
                 ' match.
                 While d3 = c1 Or d3 = c2 Or d3 = d1 Or d3 = d2 Or d3 = c3 Or d3 = c4 Or d3 = d4 Or d3 = c5 Or d3 = d5
 
-                    d3 = user.Next(0, 52)
+                    d3 = cards.Next(0, 52)
 
                 End While
                 Dealer3.Visible = True
@@ -580,11 +580,11 @@ Public Class Form1
                 DealerLbl.Text = dscore.ToString()
             ElseIf d4 < 0 Then
 
-                d4 = user.Next(0, 52)
+                d4 = cards.Next(0, 52)
 
                 While d4 = c1 Or d4 = c2 Or d4 = d1 Or d4 = d2 Or d4 = c3 Or d4 = d3 Or d4 = c4 Or d4 = c5 Or d4 = d5
 
-                    d4 = user.Next(0, 52)
+                    d4 = cards.Next(0, 52)
 
                 End While
                 Dealer4.Visible = True
@@ -615,11 +615,11 @@ Public Class Form1
                 DealerLbl.Text = dscore.ToString()
             Else
 
-                d5 = user.Next(0, 52)
+                d5 = cards.Next(0, 52)
 
                 While d5 = c1 Or d5 = c2 Or d5 = d1 Or d5 = d2 Or d5 = c3 Or d5 = d3 Or d5 = c4 Or d5 = d4 Or d5 = c5
 
-                    d5 = user.Next(0, 52)
+                    d5 = cards.Next(0, 52)
 
                 End While
                 Dealer5.Visible = True
@@ -1112,7 +1112,7 @@ Public Class Form1
             Moneylbl.Text = money.ToString("C2")
             ' The first card is drawn with no exclusion. Only the second card is kept different
             ' from it.
-            hld = user.Next(0, 52)
+            hld = cards.Next(0, 52)
             dscore = 0
 
             SlotPB2.Image = CardList.Images(hld)
@@ -1166,12 +1166,12 @@ Public Class Form1
         Bettxt.Enabled = True
         Deal3.Enabled = True
         Bettxt.Text = ""
-        hlu = user.Next(0, 52)
+        hlu = cards.Next(0, 52)
 
         ' Redrawing stops the same card from coming up twice. Another card of the same rank can
         ' still appear and gives a tie.
         While hlu = hld
-            hlu = user.Next(0, 52)
+            hlu = cards.Next(0, 52)
         End While
 
         SlotPB1.Image = CardList.Images(hlu)
@@ -1247,9 +1247,9 @@ Public Class Form1
         Bettxt.Enabled = True
         Deal3.Enabled = True
         Bettxt.Text = ""
-        hlu = user.Next(0, 52)
+        hlu = cards.Next(0, 52)
         While hlu = hld
-            hlu = user.Next(0, 52)
+            hlu = cards.Next(0, 52)
         End While
 
         SlotPB1.Image = CardList.Images(hlu)
@@ -1441,16 +1441,16 @@ Public Class Form1
             End If
             Moneylbl.Text = money.ToString("C2")
 
-            c1 = user.Next(0, 52)
-            c2 = user.Next(0, 52)
-            d1 = user.Next(0, 52)
-            d2 = user.Next(0, 52)
+            c1 = cards.Next(0, 52)
+            c2 = cards.Next(0, 52)
+            d1 = cards.Next(0, 52)
+            d2 = cards.Next(0, 52)
 
             While c1 = c2 Or c1 = d1 Or c1 = d2 Or c2 = d1 Or c2 = d2 Or d1 = d2
-                c1 = user.Next(0, 52)
-                c2 = user.Next(0, 52)
-                d1 = user.Next(0, 52)
-                d2 = user.Next(0, 52)
+                c1 = cards.Next(0, 52)
+                c2 = cards.Next(0, 52)
+                d1 = cards.Next(0, 52)
+                d2 = cards.Next(0, 52)
             End While
 
             ' This uses the same index mapping as blackjack, except that tens and face cards (36
@@ -1635,11 +1635,11 @@ Public Class Form1
             ' four cards already dealt.
             If score < 6 Then
 
-                c3 = user.Next(0, 52)
+                c3 = cards.Next(0, 52)
 
                 While c3 = c1 Or c3 = c2 Or c3 = d1 Or c3 = d2
 
-                    c3 = user.Next(0, 52)
+                    c3 = cards.Next(0, 52)
 
                 End While
                 card3.Visible = True
@@ -1823,11 +1823,11 @@ Public Class Form1
             End If
             ' The dealer draws a third card. It is checked against every card slot, and slots
             ' still at -1 never match a real card.
-            d3 = user.Next(0, 52)
+            d3 = cards.Next(0, 52)
 
             While d3 = c1 Or d3 = c2 Or d3 = d1 Or d3 = d2 Or d3 = c3 Or d3 = c4 Or d3 = d4 Or d3 = c5 Or d3 = d5
 
-                d3 = user.Next(0, 52)
+                d3 = cards.Next(0, 52)
 
             End While
             Dealer3.Visible = True
@@ -1951,16 +1951,16 @@ Public Class Form1
             End If
             Moneylbl.Text = money.ToString("C2")
 
-            c1 = user.Next(0, 52)
-            c2 = user.Next(0, 52)
-            d1 = user.Next(0, 52)
-            d2 = user.Next(0, 52)
+            c1 = cards.Next(0, 52)
+            c2 = cards.Next(0, 52)
+            d1 = cards.Next(0, 52)
+            d2 = cards.Next(0, 52)
 
             While c1 = c2 Or c1 = d1 Or c1 = d2 Or c2 = d1 Or c2 = d2 Or d1 = d2
-                c1 = user.Next(0, 52)
-                c2 = user.Next(0, 52)
-                d1 = user.Next(0, 52)
-                d2 = user.Next(0, 52)
+                c1 = cards.Next(0, 52)
+                c2 = cards.Next(0, 52)
+                d1 = cards.Next(0, 52)
+                d2 = cards.Next(0, 52)
             End While
 
             If c1 = 0 Or c1 = 1 Or c1 = 2 Or c1 = 3 Then
@@ -2107,11 +2107,11 @@ Public Class Form1
 
             If score < 6 Then
 
-                c3 = user.Next(0, 52)
+                c3 = cards.Next(0, 52)
 
                 While c3 = c1 Or c3 = c2 Or c3 = d1 Or c3 = d2
 
-                    c3 = user.Next(0, 52)
+                    c3 = cards.Next(0, 52)
 
                 End While
                 card3.Visible = True
@@ -2286,11 +2286,11 @@ Public Class Form1
                 End If
             End If
 
-            d3 = user.Next(0, 52)
+            d3 = cards.Next(0, 52)
 
             While d3 = c1 Or d3 = c2 Or d3 = d1 Or d3 = d2 Or d3 = c3 Or d3 = c4 Or d3 = d4 Or d3 = c5 Or d3 = d5
 
-                d3 = user.Next(0, 52)
+                d3 = cards.Next(0, 52)
 
             End While
             Dealer3.Visible = True

@@ -51,7 +51,7 @@ Public MustInherit Class FormTest
 
     ''' <summary>Card indexes in draw order: 0 to 3 aces, 4 to 7 twos, ..., 36 to 51 tens and faces.</summary>
     Protected Sub Cards(ParamArray indexes As Integer())
-        SetField("user", New FixedRandom(indexes))
+        SetField("cards", New FixedRandom(indexes))
     End Sub
 
     ''' <summary>The symbols each reel stops on; every frame of the spin shows them.</summary>
