@@ -884,10 +884,10 @@ Public Class Form1
     Private Sub RollBtn_Click(sender As Object, e As EventArgs) Handles RollBtn.Click
 
 
-        Dim a, b, c, d As Integer
+        Dim reel1, reel2, reel3, frame As Integer
 
 
-        d = 0
+        frame = 0
         ' With less than 25, the game returns to the menu and only Slots is disabled. The other
         ' games stay open.
         If money - 25 < 0 Then
@@ -909,60 +909,60 @@ Public Class Form1
         SlotPB2.Image = Nothing
         SlotPB3.Image = Nothing
 
-        ' Each loop shows six frames (d from 0 to 5), 150 ms apart. The first loop spins all three
-        ' reels, the second only reels 2 and 3, and the third only reel 3. So the reels stop left
-        ' to right after about 0.9, 1.8 and 2.7 seconds. The last frame's a, b and c are the
-        ' images left on screen, and they decide the payout.
-        While d <= 5
+        ' Each loop shows six frames (frame from 0 to 5), 150 ms apart. The first loop spins all
+        ' three reels, the second only reels 2 and 3, and the third only reel 3. So the reels stop
+        ' left to right after about 0.9, 1.8 and 2.7 seconds. The last frame's reel1, reel2 and
+        ' reel3 are the images left on screen, and they decide the payout.
+        While frame <= 5
 
             ' Next(0, 5) matches the five SlotList images.
-            a = slot.Next(0, 5)
-            b = slot.Next(0, 5)
-            c = slot.Next(0, 5)
+            reel1 = slot.Next(0, 5)
+            reel2 = slot.Next(0, 5)
+            reel3 = slot.Next(0, 5)
 
-            SlotPB1.Image = SlotList.Images(a)
-            SlotPB2.Image = SlotList.Images(b)
-            SlotPB3.Image = SlotList.Images(c)
+            SlotPB1.Image = SlotList.Images(reel1)
+            SlotPB2.Image = SlotList.Images(reel2)
+            SlotPB3.Image = SlotList.Images(reel3)
             ' Sleep blocks the UI thread, so Refresh is needed to paint each frame. Without it,
             ' only the last frame would appear.
             Me.Refresh()
             System.Threading.Thread.Sleep(150)
-            d = d + 1
+            frame = frame + 1
 
         End While
-        d = 0
+        frame = 0
 
-        While d <= 5
+        While frame <= 5
 
 
-            b = slot.Next(0, 5)
-            c = slot.Next(0, 5)
+            reel2 = slot.Next(0, 5)
+            reel3 = slot.Next(0, 5)
 
-            SlotPB2.Image = SlotList.Images(b)
-            SlotPB3.Image = SlotList.Images(c)
+            SlotPB2.Image = SlotList.Images(reel2)
+            SlotPB3.Image = SlotList.Images(reel3)
 
             Me.Refresh()
             System.Threading.Thread.Sleep(150)
-            d = d + 1
+            frame = frame + 1
 
         End While
-        d = 0
+        frame = 0
 
-        While d <= 5
+        While frame <= 5
 
-            c = slot.Next(0, 5)
+            reel3 = slot.Next(0, 5)
 
-            SlotPB3.Image = SlotList.Images(c)
+            SlotPB3.Image = SlotList.Images(reel3)
 
             Me.Refresh()
             System.Threading.Thread.Sleep(150)
-            d = d + 1
+            frame = frame + 1
 
         End While
 
         ' Three of a kind pays 100 and any pair pays 50. The triple is checked first so it is not
         ' paid as a pair.
-        If a = b And b = c Then
+        If reel1 = reel2 And reel2 = reel3 Then
             money = money + 100
             Moneylbl.Text = money.ToString("C2")
             ' This is the same out-of-funds sequence as blackjack, returning through the Slots
@@ -981,7 +981,7 @@ Public Class Form1
             Else
 
             End If
-        ElseIf a = b Or a = c Or b = c Then
+        ElseIf reel1 = reel2 Or reel1 = reel3 Or reel2 = reel3 Then
             money = money + 50
             Moneylbl.Text = money.ToString("C2")
             If money = 0 Then
