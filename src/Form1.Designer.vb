@@ -26,7 +26,7 @@ Partial Class Form1
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.BJlbl = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.TItle = New System.Windows.Forms.Label()
+        Me.Title = New System.Windows.Forms.Label()
         Me.HomePB = New System.Windows.Forms.PictureBox()
         Me.BJpb = New System.Windows.Forms.PictureBox()
         Me.CardList = New System.Windows.Forms.ImageList(Me.components)
@@ -107,16 +107,16 @@ Partial Class Form1
         Me.Label2.TabIndex = 1
         Me.Label2.Text = "Please Select a Game to play"
         '
-        'TItle
+        'Title
         '
-        Me.TItle.AutoSize = True
-        Me.TItle.Font = New System.Drawing.Font("Modern No. 20", 25.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TItle.Location = New System.Drawing.Point(232, 9)
-        Me.TItle.Name = "TItle"
-        Me.TItle.Size = New System.Drawing.Size(284, 45)
-        Me.TItle.TabIndex = 0
-        Me.TItle.Text = "Marlin Casino"
-        Me.TItle.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Title.AutoSize = True
+        Me.Title.Font = New System.Drawing.Font("Modern No. 20", 25.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Title.Location = New System.Drawing.Point(232, 9)
+        Me.Title.Name = "Title"
+        Me.Title.Size = New System.Drawing.Size(284, 45)
+        Me.Title.TabIndex = 0
+        Me.Title.Text = "Marlin Casino"
+        Me.Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'HomePB
         '
@@ -578,7 +578,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Deck)
         Me.Controls.Add(Me.Quitbtn)
         Me.Controls.Add(Me.Dealbtn)
-        Me.Controls.Add(Me.TItle)
+        Me.Controls.Add(Me.Title)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.BJlbl)
         Me.Controls.Add(Me.HighLow)
@@ -612,7 +612,7 @@ Partial Class Form1
 
     Friend WithEvents BJlbl As Label
     Friend WithEvents Label2 As Label
-    Friend WithEvents TItle As Label
+    Friend WithEvents Title As Label
     Friend WithEvents HomePB As PictureBox
     Friend WithEvents BJpb As PictureBox
     Friend WithEvents CardList As ImageList

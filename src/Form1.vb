@@ -43,7 +43,7 @@ Public Class Form1
 
         BJlbl.Enabled = False
         BJlbl.Visible = False
-        TItle.Visible = False
+        Title.Visible = False
         Label2.Visible = False
         HomePB.Visible = False
 
@@ -89,7 +89,7 @@ Public Class Form1
 
         BJpb.Visible = False
 
-        TItle.Visible = True
+        Title.Visible = True
         BJlbl.Enabled = True
         BJlbl.Visible = True
         HighLow.Visible = True
@@ -351,7 +351,7 @@ Public Class Form1
 
         BJpb.Visible = False
 
-        TItle.Visible = True
+        Title.Visible = True
         BJlbl.Enabled = True
         BJlbl.Visible = True
         HomePB.Visible = True
@@ -791,7 +791,7 @@ Public Class Form1
 
         BJlbl.Enabled = False
         BJlbl.Visible = False
-        TItle.Visible = False
+        Title.Visible = False
         Label2.Visible = False
         HomePB.Visible = False
         BJpb.Visible = False
@@ -842,7 +842,7 @@ Public Class Form1
 
 
         BJpb.Visible = False
-        TItle.Visible = True
+        Title.Visible = True
         BJlbl.Enabled = True
         BJlbl.Visible = True
         HomePB.Visible = True
@@ -1039,7 +1039,7 @@ Public Class Form1
         Quit3.Enabled = True
         HighLow.Enabled = False
         HighLow.Visible = False
-        TItle.Visible = False
+        Title.Visible = False
         Label2.Visible = False
         HomePB.Visible = False
         baccaratbtn.Visible = False
@@ -1054,7 +1054,7 @@ Public Class Form1
     Private Sub Quit3_Click(sender As Object, e As EventArgs) Handles Quit3.Click
         HomePB.Visible = True
         BJpb.Visible = False
-        TItle.Visible = True
+        Title.Visible = True
         Label2.Visible = True
         Quit3.Visible = False
         Quit3.Enabled = False
@@ -1314,7 +1314,7 @@ Public Class Form1
     Private Sub baccaratbtn_Click(sender As Object, e As EventArgs) Handles baccaratbtn.Click
 
         HomePB.Visible = False
-        TItle.Visible = False
+        Title.Visible = False
         Label2.Visible = False
         BJpb.Visible = True
         Deck.Visible = True
@@ -1344,7 +1344,7 @@ Public Class Form1
     ''' </summary>
     Private Sub quit4_Click(sender As Object, e As EventArgs) Handles quit4.Click
         BJpb.Visible = False
-        TItle.Visible = True
+        Title.Visible = True
         Label2.Visible = True
         HomePB.Visible = True
         Deck.Visible = False
