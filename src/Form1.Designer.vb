@@ -25,7 +25,7 @@ Partial Class Form1
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.BJlbl = New System.Windows.Forms.Label()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.PromptLbl = New System.Windows.Forms.Label()
         Me.Title = New System.Windows.Forms.Label()
         Me.HomePB = New System.Windows.Forms.PictureBox()
         Me.BJpb = New System.Windows.Forms.PictureBox()
@@ -97,15 +97,15 @@ Partial Class Form1
         Me.BJlbl.TabIndex = 2
         Me.BJlbl.Text = "Black Jack"
         '
-        'Label2
+        'PromptLbl
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Font = New System.Drawing.Font("Modern No. 20", 16.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.Location = New System.Drawing.Point(207, 54)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(334, 30)
-        Me.Label2.TabIndex = 1
-        Me.Label2.Text = "Please Select a Game to play"
+        Me.PromptLbl.AutoSize = True
+        Me.PromptLbl.Font = New System.Drawing.Font("Modern No. 20", 16.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PromptLbl.Location = New System.Drawing.Point(207, 54)
+        Me.PromptLbl.Name = "PromptLbl"
+        Me.PromptLbl.Size = New System.Drawing.Size(334, 30)
+        Me.PromptLbl.TabIndex = 1
+        Me.PromptLbl.Text = "Please Select a Game to play"
         '
         'Title
         '
@@ -579,7 +579,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Quitbtn)
         Me.Controls.Add(Me.Dealbtn)
         Me.Controls.Add(Me.Title)
-        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.PromptLbl)
         Me.Controls.Add(Me.BJlbl)
         Me.Controls.Add(Me.HighLow)
         Me.Controls.Add(Me.baccaratbtn)
@@ -611,7 +611,7 @@ Partial Class Form1
     End Sub
 
     Friend WithEvents BJlbl As Label
-    Friend WithEvents Label2 As Label
+    Friend WithEvents PromptLbl As Label
     Friend WithEvents Title As Label
     Friend WithEvents HomePB As PictureBox
     Friend WithEvents BJpb As PictureBox

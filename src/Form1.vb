@@ -44,7 +44,7 @@ Public Class Form1
         BJlbl.Enabled = False
         BJlbl.Visible = False
         Title.Visible = False
-        Label2.Visible = False
+        PromptLbl.Visible = False
         HomePB.Visible = False
 
         BJpb.Visible = True
@@ -95,7 +95,7 @@ Public Class Form1
         HighLow.Visible = True
         HighLow.Enabled = True
         HomePB.Visible = True
-        Label2.Visible = True
+        PromptLbl.Visible = True
         card1.Visible = False
         card2.Visible = False
         card3.Visible = False
@@ -355,7 +355,7 @@ Public Class Form1
         BJlbl.Enabled = True
         BJlbl.Visible = True
         HomePB.Visible = True
-        Label2.Visible = True
+        PromptLbl.Visible = True
         card1.Visible = False
         card2.Visible = False
         card3.Visible = False
@@ -792,7 +792,7 @@ Public Class Form1
         BJlbl.Enabled = False
         BJlbl.Visible = False
         Title.Visible = False
-        Label2.Visible = False
+        PromptLbl.Visible = False
         HomePB.Visible = False
         BJpb.Visible = False
         Dealbtn.Visible = False
@@ -846,7 +846,7 @@ Public Class Form1
         BJlbl.Enabled = True
         BJlbl.Visible = True
         HomePB.Visible = True
-        Label2.Visible = True
+        PromptLbl.Visible = True
         Hitbtn.Enabled = False
         Standbtn.Enabled = False
         Hitbtn.Visible = False
@@ -1040,7 +1040,7 @@ Public Class Form1
         HighLow.Enabled = False
         HighLow.Visible = False
         Title.Visible = False
-        Label2.Visible = False
+        PromptLbl.Visible = False
         HomePB.Visible = False
         baccaratbtn.Visible = False
         baccaratbtn.Enabled = False
@@ -1055,7 +1055,7 @@ Public Class Form1
         HomePB.Visible = True
         BJpb.Visible = False
         Title.Visible = True
-        Label2.Visible = True
+        PromptLbl.Visible = True
         Quit3.Visible = False
         Quit3.Enabled = False
         BJlbl.Visible = True
@@ -1315,7 +1315,7 @@ Public Class Form1
 
         HomePB.Visible = False
         Title.Visible = False
-        Label2.Visible = False
+        PromptLbl.Visible = False
         BJpb.Visible = True
         Deck.Visible = True
         BJlbl.Visible = False
@@ -1345,7 +1345,7 @@ Public Class Form1
     Private Sub quit4_Click(sender As Object, e As EventArgs) Handles quit4.Click
         BJpb.Visible = False
         Title.Visible = True
-        Label2.Visible = True
+        PromptLbl.Visible = True
         HomePB.Visible = True
         Deck.Visible = False
         BJlbl.Visible = True

@@ -78,7 +78,7 @@ Public MustInherit Class FormTest
     End Sub
 
     Protected Sub AssertMenu()
-        AssertShown("Title", "Label2", "BJlbl", "SlotsLbl", "HighLow", "baccaratbtn")
+        AssertShown("Title", "PromptLbl", "BJlbl", "SlotsLbl", "HighLow", "baccaratbtn")
     End Sub
 
     Protected Sub AssertHidden(ParamArray names As String())

@@ -6,7 +6,7 @@ Public Class MenuTests
     <Fact>
     Public Sub StartShowsMenuAndBalance()
         Assert.Equal("Marlin Casino", Ctl("Title").Text)
-        Assert.Equal("Please Select a Game to play", Ctl("Label2").Text)
+        Assert.Equal("Please Select a Game to play", Ctl("PromptLbl").Text)
         Assert.Equal("Black Jack", Ctl("BJlbl").Text)
         Assert.Equal("Slots", Ctl("SlotsLbl").Text)
         Assert.Equal("High Low", Ctl("HighLow").Text)
