@@ -64,9 +64,9 @@ Partial Class Form1
         Me.LowBtn = New System.Windows.Forms.Button()
         Me.baccaratbtn = New System.Windows.Forms.Label()
         Me.quit4 = New System.Windows.Forms.Button()
-        Me.deal4 = New System.Windows.Forms.Button()
+        Me.PlayerBtn = New System.Windows.Forms.Button()
         Me.Hit2 = New System.Windows.Forms.Button()
-        Me.deal5 = New System.Windows.Forms.Button()
+        Me.DealerBtn = New System.Windows.Forms.Button()
         Me.ResultLbl = New System.Windows.Forms.Label()
         CType(Me.HomePB, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BJpb, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -504,14 +504,14 @@ Partial Class Form1
         Me.quit4.Text = "Quit"
         Me.quit4.UseVisualStyleBackColor = True
         '
-        'deal4
+        'PlayerBtn
         '
-        Me.deal4.Location = New System.Drawing.Point(710, 124)
-        Me.deal4.Name = "deal4"
-        Me.deal4.Size = New System.Drawing.Size(75, 23)
-        Me.deal4.TabIndex = 40
-        Me.deal4.Text = "Player"
-        Me.deal4.UseVisualStyleBackColor = True
+        Me.PlayerBtn.Location = New System.Drawing.Point(710, 124)
+        Me.PlayerBtn.Name = "PlayerBtn"
+        Me.PlayerBtn.Size = New System.Drawing.Size(75, 23)
+        Me.PlayerBtn.TabIndex = 40
+        Me.PlayerBtn.Text = "Player"
+        Me.PlayerBtn.UseVisualStyleBackColor = True
         '
         'Hit2
         '
@@ -522,14 +522,14 @@ Partial Class Form1
         Me.Hit2.Text = "Hit"
         Me.Hit2.UseVisualStyleBackColor = True
         '
-        'deal5
+        'DealerBtn
         '
-        Me.deal5.Location = New System.Drawing.Point(710, 95)
-        Me.deal5.Name = "deal5"
-        Me.deal5.Size = New System.Drawing.Size(75, 23)
-        Me.deal5.TabIndex = 42
-        Me.deal5.Text = "Dealer"
-        Me.deal5.UseVisualStyleBackColor = True
+        Me.DealerBtn.Location = New System.Drawing.Point(710, 95)
+        Me.DealerBtn.Name = "DealerBtn"
+        Me.DealerBtn.Size = New System.Drawing.Size(75, 23)
+        Me.DealerBtn.TabIndex = 42
+        Me.DealerBtn.Text = "Dealer"
+        Me.DealerBtn.UseVisualStyleBackColor = True
         '
         'ResultLbl
         '
@@ -545,9 +545,9 @@ Partial Class Form1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(832, 450)
         Me.Controls.Add(Me.ResultLbl)
-        Me.Controls.Add(Me.deal5)
+        Me.Controls.Add(Me.DealerBtn)
         Me.Controls.Add(Me.Hit2)
-        Me.Controls.Add(Me.deal4)
+        Me.Controls.Add(Me.PlayerBtn)
         Me.Controls.Add(Me.quit4)
         Me.Controls.Add(Me.LowBtn)
         Me.Controls.Add(Me.HighBtn)
@@ -650,8 +650,8 @@ Partial Class Form1
     Friend WithEvents LowBtn As Button
     Friend WithEvents baccaratbtn As Label
     Friend WithEvents quit4 As Button
-    Friend WithEvents deal4 As Button
+    Friend WithEvents PlayerBtn As Button
     Friend WithEvents Hit2 As Button
-    Friend WithEvents deal5 As Button
+    Friend WithEvents DealerBtn As Button
     Friend WithEvents ResultLbl As Label
 End Class

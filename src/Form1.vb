@@ -142,10 +142,10 @@ Public Class Form1
         quit4.Enabled = False
         Hit2.Visible = False
         Hit2.Enabled = False
-        deal4.Visible = False
-        deal4.Enabled = False
-        deal5.Visible = False
-        deal5.Enabled = False
+        PlayerBtn.Visible = False
+        PlayerBtn.Enabled = False
+        DealerBtn.Visible = False
+        DealerBtn.Enabled = False
         ResultLbl.Visible = False
         ResultLbl.Enabled = False
 
@@ -1308,8 +1308,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This opens baccarat with both bet buttons: deal4 bets on the player side and deal5 on the
-    ''' dealer side. Both read the same Bettxt.
+    ''' This opens baccarat with both bet buttons: PlayerBtn bets on the player side and DealerBtn
+    ''' on the dealer side. Both read the same Bettxt.
     ''' </summary>
     Private Sub baccaratbtn_Click(sender As Object, e As EventArgs) Handles baccaratbtn.Click
 
@@ -1330,10 +1330,10 @@ Public Class Form1
         quit4.Enabled = True
         Bettxt.Visible = True
         Bettxt.Enabled = True
-        deal4.Visible = True
-        deal4.Enabled = True
-        deal5.Visible = True
-        deal5.Enabled = True
+        PlayerBtn.Visible = True
+        PlayerBtn.Enabled = True
+        DealerBtn.Visible = True
+        DealerBtn.Enabled = True
         ResultLbl.Visible = False
 
     End Sub
@@ -1362,10 +1362,10 @@ Public Class Form1
         Bettxt.Visible = False
         Hit2.Visible = False
         Hit2.Enabled = False
-        deal4.Visible = False
-        deal4.Enabled = False
-        deal5.Enabled = False
-        deal5.Visible = False
+        PlayerBtn.Visible = False
+        PlayerBtn.Enabled = False
+        DealerBtn.Enabled = False
+        DealerBtn.Visible = False
         card1.Visible = False
         card2.Visible = False
         card3.Visible = False
@@ -1400,7 +1400,7 @@ Public Class Form1
     ''' Totals and card slots are reset before the bet is read, so they are cleared even when no bet
     ''' is accepted.
     ''' </summary>
-    Private Sub deal4_Click(sender As Object, e As EventArgs) Handles deal4.Click
+    Private Sub PlayerBtn_Click(sender As Object, e As EventArgs) Handles PlayerBtn.Click
         score = 0
         dscore = 0
         c3 = -1
@@ -1908,10 +1908,10 @@ Public Class Form1
 
     ''' <summary>
     ''' This is the dealer-side baccarat bet. The deal, the third-card rules and the drawing are the
-    ''' same as deal4. Only the comparisons are reversed: here the dealer's higher total wins, and a
-    ''' win pays 0.95 to 1.
+    ''' same as PlayerBtn. Only the comparisons are reversed: here the dealer's higher total wins,
+    ''' and a win pays 0.95 to 1.
     ''' </summary>
-    Private Sub deal5_Click(sender As Object, e As EventArgs) Handles deal5.Click
+    Private Sub DealerBtn_Click(sender As Object, e As EventArgs) Handles DealerBtn.Click
         score = 0
         dscore = 0
         c3 = -1
